@@ -117,6 +117,7 @@ Friend Class Calendar
         ' FormattedText keeps the slashes; Text drops the mask literals and would not read as a
         ' date.
         txDiaSemana.Text = oLib.CR_fDiaDaSemana(Weekday6(CDate(txData.FormattedText), 1))
+        lblDiasNoMes.Caption = CStr(CRCalendar1.DiasNoMes)
         lfLoading = False
         CRCalendar1.Refresh()
         Exit Sub
