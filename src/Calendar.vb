@@ -48,6 +48,9 @@ Friend Class Calendar
 
     Private Sub cmdSpinDir1_Click() Handles cmdSpinDir1.Click
         PYear = PYear + 1
+        ' Day 0 of the next month is the last of this one: a day past it, such as 29 February in
+        ' a year with no 29th or 31 going to a month of 30, becomes that last day.
+        DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txAno.Text = CStr(PYear)
         CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
         CRCalendar1.Refresh()
@@ -60,6 +63,7 @@ Friend Class Calendar
             PMonth = 1
             PYear = PYear + 1
         End If
+        DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txMes.Text = CStr(PMonth)
         txAno.Text = CStr(PYear)
         CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
@@ -68,6 +72,7 @@ Friend Class Calendar
 
     Private Sub cmdSpinEsq1_Click() Handles cmdSpinEsq1.Click
         PYear = PYear - 1
+        DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txAno.Text = CStr(PYear)
         CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
         CRCalendar1.Refresh()
@@ -80,6 +85,7 @@ Friend Class Calendar
             PMonth = 12
             PYear = PYear - 1
         End If
+        DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txMes.Text = CStr(PMonth)
         txAno.Text = CStr(PYear)
         CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
@@ -149,6 +155,7 @@ Trata_Erro:
     Private Sub txAno_LostFocus() Handles txAno.LostFocus
         If IsNumeric6(txAno.Text) Then
             PYear = CShort((txAno.Text))
+            DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
             CRCalendar1.Data = DateSerial(PYear, PMonth, DiaCorr)
         Else
             oErro.CR_Msg(22, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário")
@@ -181,6 +188,7 @@ Trata_Erro:
             ' month.
             If txMes.Text > 0 And txMes.Text < 13 Then
                 PMonth = CShort((txMes.Text))
+                DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
                 CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
             Else
                 oErro.CR_Msg(21, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário")

@@ -81,42 +81,50 @@ Public Class CalendarTests
 
     <Fact>
     Public Sub YearButtonsMoveTheYear()
-        With Abre("15/04/2020")
-            .cmdSpinDir1.PerformClick()
-            Assert.Equal({"2021", "15/04/2021", "Quinta-feira"}, {.txAno.Text, .txData.FormattedText, .txDiaSemana.Text})
+        ' 29 February becomes the 28th in a year with no 29th.
+        With Abre("29/02/2020")
+            Assert.Empty(Mensagens(Sub() .cmdSpinDir1.PerformClick()))
+            Assert.Equal({"2021", "28/02/2021", "Domingo"}, {.txAno.Text, .txData.FormattedText, .txDiaSemana.Text})
             .cmdSpinEsq1.PerformClick()
             .cmdSpinEsq1.PerformClick()
-            Assert.Equal({"2019", "15/04/2019", "Segunda-feira"}, {.txAno.Text, .txData.FormattedText, .txDiaSemana.Text})
+            Assert.Equal({"2019", "28/02/2019", "Quinta-feira"}, {.txAno.Text, .txData.FormattedText, .txDiaSemana.Text})
         End With
     End Sub
 
     <Fact>
     Public Sub MonthButtonsWrapIntoTheNextAndLastYear()
-        With Abre("15/12/2020")
+        ' A day past the end of the next or last month becomes its last day.
+        With Abre("31/12/2020")
             .cmdSpinDir2.PerformClick()
-            Assert.Equal({"1", "2021", "15/01/2021"}, {.txMes.Text, .txAno.Text, .txData.FormattedText})
+            Assert.Equal({"1", "2021", "31/01/2021"}, {.txMes.Text, .txAno.Text, .txData.FormattedText})
+            Assert.Empty(Mensagens(Sub() .cmdSpinDir2.PerformClick()))
+            Assert.Equal({"2", "2021", "28/02/2021"}, {.txMes.Text, .txAno.Text, .txData.FormattedText})
             .cmdSpinEsq2.PerformClick()
-            Assert.Equal({"12", "2020", "15/12/2020"}, {.txMes.Text, .txAno.Text, .txData.FormattedText})
+            .cmdSpinEsq2.PerformClick()
+            Assert.Equal({"12", "2020", "28/12/2020"}, {.txMes.Text, .txAno.Text, .txData.FormattedText})
+            .txDia.Text = "31"
+            Assert.Empty(Mensagens(Sub() .cmdSpinEsq2.PerformClick()))
+            Assert.Equal({"11", "2020", "30/11/2020"}, {.txMes.Text, .txAno.Text, .txData.FormattedText})
         End With
     End Sub
 
     <Fact>
     Public Sub TypedYearIsTakenOnLeavingOrShowsMessage22()
-        With Abre("15/04/2020")
-            Digita(.txAno, "2024", .txMes)
-            Assert.Equal({"15/04/2024", "Segunda-feira"}, {.txData.FormattedText, .txDiaSemana.Text})
+        With Abre("29/02/2020")
+            Digita(.txAno, "2021", .txMes)
+            Assert.Equal({"28/02/2021", "Domingo"}, {.txData.FormattedText, .txDiaSemana.Text})
             Assert.Equal({"Calendário: A data informada não é válida."}, Mensagens(Sub() Digita(.txAno, "abc", .txMes)))
         End With
     End Sub
 
     <Fact>
     Public Sub TypedMonthIsTakenOnLeavingOrShowsMessage21()
-        With Abre("15/04/2020")
-            Digita(.txMes, "6", .txAno)
-            Assert.Equal({"15/06/2020", "Segunda-feira"}, {.txData.FormattedText, .txDiaSemana.Text})
+        With Abre("31/03/2020")
+            Assert.Empty(Mensagens(Sub() Digita(.txMes, "6", .txAno)))
+            Assert.Equal({"30/06/2020", "Terça-feira"}, {.txData.FormattedText, .txDiaSemana.Text})
             Assert.Equal({"Calendário: O mês informado não é válido."}, Mensagens(Sub() Digita(.txMes, "13", .txAno)))
             Assert.Equal({"Calendário: O mês informado não é válido."}, Mensagens(Sub() Digita(.txMes, "abc", .txAno)))
-            Assert.Equal("15/06/2020", .CRCalendar1.Data)
+            Assert.Equal("30/06/2020", .CRCalendar1.Data)
         End With
     End Sub
 
