@@ -93,8 +93,7 @@ Friend Class Calendar
     End Sub
 
     Private Sub CRCalendar1_TrapErro(CodErro As Integer, Descricao As String) Handles CRCalendar1.TrapErro
-        Dim iResp As Short
-        iResp = oErro.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário", 2)
+        oErro.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário", 2)
     End Sub
 
     Private Sub Form_Load() Handles MyBase.Load
