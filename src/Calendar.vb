@@ -33,9 +33,9 @@ Friend Class Calendar
             txMes.Text = CStr(PMonth)
             txDia.Text = CStr(DiaCorr)
             CL_dData = txDia.Text & "/" & txMes.Text & "/" & txAno.Text
-            txData.Text = Format6(CL_dData, "dd/mm/yyyy", 0, 0)
+            txData.Text = Format6(CL_dData, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
             lblDiasNoMes.Caption = CStr(CRCalendar1.DiasNoMes)
-            txDiaSemana.Text = oLib.CR_fDiaDaSemana(Weekday6(CDate(CRCalendar1.Data), 1))
+            txDiaSemana.Text = oLib.CR_fDiaDaSemana(Weekday6(CDate(CRCalendar1.Data), FirstDayOfWeek.Sunday))
         End If
     End Sub
 
@@ -52,7 +52,7 @@ Friend Class Calendar
         ' a year with no 29th or 31 going to a month of 30, becomes that last day.
         DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txAno.Text = CStr(PYear)
-        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
+        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         CRCalendar1.Refresh()
     End Sub
 
@@ -66,7 +66,7 @@ Friend Class Calendar
         DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txMes.Text = CStr(PMonth)
         txAno.Text = CStr(PYear)
-        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
+        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         CRCalendar1.Refresh()
     End Sub
 
@@ -74,7 +74,7 @@ Friend Class Calendar
         PYear = PYear - 1
         DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txAno.Text = CStr(PYear)
-        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
+        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         CRCalendar1.Refresh()
     End Sub
 
@@ -88,7 +88,7 @@ Friend Class Calendar
         DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
         txMes.Text = CStr(PMonth)
         txAno.Text = CStr(PYear)
-        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
+        CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         CRCalendar1.Refresh()
     End Sub
 
@@ -118,10 +118,10 @@ Friend Class Calendar
         txAno.Text = CStr(PYear)
         txMes.Text = CStr(PMonth)
         txDia.Text = CStr(DiaCorr)
-        txData.Text = Format6(CL_dData, "dd/mm/yyyy", 0, 0)
+        txData.Text = Format6(CL_dData, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         ' FormattedText keeps the slashes; Text drops the mask literals and would not read as a
         ' date.
-        txDiaSemana.Text = oLib.CR_fDiaDaSemana(Weekday6(CDate(txData.FormattedText), 1))
+        txDiaSemana.Text = oLib.CR_fDiaDaSemana(Weekday6(CDate(txData.FormattedText), FirstDayOfWeek.Sunday))
         lblDiasNoMes.Caption = CStr(CRCalendar1.DiasNoMes)
         lfLoading = False
         CRCalendar1.Refresh()
@@ -129,8 +129,8 @@ Friend Class Calendar
 
 Trata_Erro:
         iResp = oErro.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário", 0)
-        ' Only a response of 5 resumes at the statement after the one that failed.
-        If iResp = 5 Then Resume Next
+        ' Only Ignore resumes at the statement after the one that failed.
+        If iResp = MsgBoxResult.Ignore Then Resume Next
 
     End Sub
 
@@ -142,7 +142,7 @@ Trata_Erro:
             ' The result goes back through CL_dData: empty after Cancel, otherwise the day, month
             ' and year boxes joined and formatted as dd/mm/yyyy.
             CL_dData = txDia.Text & "/" & txMes.Text & "/" & txAno.Text
-            CL_dData = Format6(CL_dData, "dd/mm/yyyy", 0, 0)
+            CL_dData = Format6(CL_dData, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         End If
     End Sub
 
@@ -166,7 +166,7 @@ Trata_Erro:
             PYear = Year(txData.FormattedText)
             PMonth = Month(txData.FormattedText)
             DiaCorr = CShort((Day(txData.FormattedText)))
-            CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
+            CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         Else
             oErro.CR_Msg(22, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário")
         End If
@@ -176,7 +176,7 @@ Trata_Erro:
         ' Runs on every keystroke; non-numeric text is ignored without a message.
         If IsNumeric6(txDia.Text) Then
             CRCalendar1.Dia = CShort((txDia.Text))
-            CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & txDia.Text, "dd/mm/yyyy", 0, 0)
+            CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & txDia.Text, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
             CRCalendar1.Refresh()
         End If
     End Sub
@@ -188,7 +188,7 @@ Trata_Erro:
             If txMes.Text > 0 And txMes.Text < 13 Then
                 PMonth = CShort((txMes.Text))
                 DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
-                CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", 0, 0)
+                CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
             Else
                 oErro.CR_Msg(21, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário")
             End If

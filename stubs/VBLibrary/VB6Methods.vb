@@ -6,14 +6,14 @@ Namespace VBLibrary
         ' VB6's Format for a date, or a text that reads as one; any other text comes back as it is.
         ' In VB6 an m is the month unless it follows an h; .NET wants M for the month. The first day
         ' of the week and the first week of the year only count in week formats, which no caller uses.
-        Public Function Format6(ByVal Expression As Object, ByVal Style As String, ByVal iFirstDayOfWeek As Integer, ByVal iFirstWeekOfYear As Integer) As String
+        Public Function Format6(ByVal Expression As Object, ByVal Style As String, ByVal DayOfWeek As FirstDayOfWeek, ByVal WeekOfYear As FirstWeekOfYear) As String
             If Not IsDate(Expression) Then Return CStr(Expression)
             Return Format(CDate(Expression), System.Text.RegularExpressions.Regex.Replace(Style, "(?<!h[^a-z]*)m+", Function(m) m.Value.ToUpper()))
         End Function
 
-        ' 1 is iFirstDayOfWeek (1 = Sunday), 7 the day before it.
-        Public Function Weekday6(ByVal DateValue As Date, ByVal iFirstDayOfWeek As Integer) As Integer
-            Return Weekday(DateValue, CType(iFirstDayOfWeek, FirstDayOfWeek))
+        ' 1 is DayOfWeek, 7 the day before it.
+        Public Function Weekday6(ByVal DateValue As Date, ByVal DayOfWeek As FirstDayOfWeek) As Integer
+            Return Weekday(DateValue, DayOfWeek)
         End Function
 
         ' Closes the form, so that its Unload event runs.
