@@ -153,7 +153,7 @@ Trata_Erro:
 
     Private Sub txAno_LostFocus() Handles txAno.LostFocus
         If IsNumeric6(txAno.Text) Then
-            PYear = CShort((txAno.Text))
+            PYear = CShort(txAno.Text)
             DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
             CRCalendar1.Data = DateSerial(PYear, PMonth, DiaCorr)
         Else
@@ -165,7 +165,7 @@ Trata_Erro:
         If IsDate6(txData.FormattedText) Then
             PYear = Year(txData.FormattedText)
             PMonth = Month(txData.FormattedText)
-            DiaCorr = CShort((Day(txData.FormattedText)))
+            DiaCorr = Day(txData.FormattedText)
             CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
         Else
             oErro.CR_Msg(22, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Calendário")
@@ -175,7 +175,7 @@ Trata_Erro:
     Private Sub txDia_Change() Handles txDia.Change
         ' Runs on every keystroke; non-numeric text is ignored without a message.
         If IsNumeric6(txDia.Text) Then
-            CRCalendar1.Dia = CShort((txDia.Text))
+            CRCalendar1.Dia = CShort(txDia.Text)
             CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & txDia.Text, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
             CRCalendar1.Refresh()
         End If
@@ -186,7 +186,7 @@ Trata_Erro:
             ' Only months 1 to 12 are taken; anything else shows message 21 and keeps the previous
             ' month.
             If txMes.Text > 0 And txMes.Text < 13 Then
-                PMonth = CShort((txMes.Text))
+                PMonth = CShort(txMes.Text)
                 DiaCorr = Math.Min(DiaCorr, Day(DateSerial(PYear, PMonth + 1, 0)))
                 CRCalendar1.Data = Format6(PYear & "/" & PMonth & "/" & DiaCorr, "dd/mm/yyyy", FirstDayOfWeek.System, FirstWeekOfYear.System)
             Else
